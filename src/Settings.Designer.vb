@@ -16,6 +16,15 @@ Friend NotInheritable Class Settings
             Return defaultInstance
         End Get
     End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Host=localhost;Database=testescallingsproc;Username=postgres;Password=postgres")>  _
+    Public ReadOnly Property ConnectionString() As String
+        Get
+            Return CType(Me("ConnectionString"),String)
+        End Get
+    End Property
 End Class
 
 Namespace My
