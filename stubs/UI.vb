@@ -35,6 +35,26 @@ Namespace UI.Windows.Forms
         Public Property PopulationDataSourceSettings As ListPopulationSettings
         Public Property PopulationType As ListPopulationType
 
+        ' Mono moves a cleared pick back to the bound list's current row; .NET, with FormattingEnabled, keeps it cleared.
+        Private _clearing As Boolean
+
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(ByVal value As Integer)
+                _clearing = value = -1
+                MyBase.SelectedIndex = value
+                _clearing = False
+            End Set
+        End Property
+
+        Protected Overrides ReadOnly Property AllowSelection As Boolean
+            Get
+                Return Not _clearing
+            End Get
+        End Property
+
         ' Once made at run time, the combo lists the rows that the business object's method fills, one item a row.
         Protected Overrides Sub OnCreateControl()
             MyBase.OnCreateControl()
