@@ -8,8 +8,7 @@ Public Class Form1
             Using bo As New CustomersBO
                 ' SelectedValue holds cust_pk, the ValueMember set for this combo in the designer.
                 Dim cust_pk As Integer = CType(cboCustomersWithOrders.SelectedValue, Integer)
-                Dim orderSummary As String = bo.GetOrderSummary(cust_pk)
-                lblOrderSummary.Text = orderSummary
+                lblOrderSummary.Text = bo.GetOrderSummary(cust_pk)
             End Using
         End If
     End Sub
